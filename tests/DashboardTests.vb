@@ -24,12 +24,13 @@ Public Class DashboardTests
     Public Sub SavedPortIsPreselectedAndTheLastPortIsWrittenBack()
         Board("COM1")
         Board("COM2")
+        Board("COM3")
         Start("COM2")
         Assert.Equal("COM2", Box("AvailablePorts"))
         Expect(Startup & Startup, "COM2")
-        Find(Of ComboBox)("AvailablePorts").SelectedIndex = 0
+        Find(Of ComboBox)("AvailablePorts").SelectedIndex = 2
         Form.Close()
-        Assert.Contains("<ComPort>COM1</ComPort>", File.ReadAllText("Dashboard.ini"))
+        Assert.Contains("<ComPort>COM3</ComPort>", File.ReadAllText("Dashboard.ini"))
     End Sub
 
     <Fact>
@@ -42,6 +43,10 @@ Public Class DashboardTests
         Find(Of ComboBox)("AvailablePorts").SelectedIndex = 1
         Expect(Startup, "COM3")
         Assert.Empty(Messages)
+        Dim stty As New ProcessStartInfo("stty", "-F COM3 -a") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Dim settings As String = Process.Start(stty).StandardOutput.ReadToEnd()
+        Assert.Contains("speed 115200 baud", settings)
+        Assert.Matches("-parenb .* cs8 .* -cstopb", settings)
     End Sub
 
     <Fact>
@@ -49,8 +54,10 @@ Public Class DashboardTests
         StartOnCom1()
         Tick("Htr2Enable")
         Expect("HE 2 1" & vbCrLf & "HV 2 1" & vbCrLf)
-        Enter("Htr1Setpoint", "150")
-        Expect("he 1 1" & vbCrLf & "h 1 150" & vbCrLf & "ha 1 1" & vbCrLf)
+        For n As Integer = 1 To 3
+            Enter("Htr" & n & "Setpoint", "15" & n)
+            Expect("he " & n & " 1" & vbCrLf & "h " & n & " 15" & n & vbCrLf & "ha " & n & " 1" & vbCrLf)
+        Next
     End Sub
 
     <Fact>
@@ -58,8 +65,10 @@ Public Class DashboardTests
         StartOnCom1()
         Tick("EPC1Enable")
         Expect("EE 1 1" & vbCrLf & "EV 1 1" & vbCrLf)
-        Enter("EPC2Setpoint", "3.5")
-        Expect("ee 2 1" & vbCrLf & "e 2 3.5" & vbCrLf)
+        For n As Integer = 1 To 2
+            Enter("EPC" & n & "Setpoint", "3." & n)
+            Expect("ee " & n & " 1" & vbCrLf & "e " & n & " 3." & n & vbCrLf)
+        Next
     End Sub
 
     <Fact>
@@ -91,18 +100,20 @@ Public Class DashboardTests
     <Fact>
     Public Sub TcdControlsSendTheirCommands()
         StartOnCom1()
-        Enter("TCD1Volts", "5")
-        Expect("T 1 5" & vbCrLf)
-        Enter("TCD2Gain", "2")
-        Expect("TG 2 2" & vbCrLf)
-        Enter("TCD1Offset", "7")
-        Expect("TO 1 7" & vbCrLf)
-        Click("TCD2Zero")
-        Expect("TZ 2" & vbCrLf)
-        Tick("TCD1Enable")
-        Expect("TV 1 1 " & vbCrLf)
-        Tick("TCD1Enable", False)
-        Expect("TV 1 0" & vbCrLf)
+        For n As Integer = 1 To 2
+            Enter("TCD" & n & "Volts", "5." & n)
+            Expect("T " & n & " 5." & n & vbCrLf)
+            Enter("TCD" & n & "Gain", "2" & n)
+            Expect("TG " & n & " 2" & n & vbCrLf)
+            Enter("TCD" & n & "Offset", "7" & n)
+            Expect("TO " & n & " 7" & n & vbCrLf)
+            Click("TCD" & n & "Zero")
+            Expect("TZ " & n & vbCrLf)
+            Tick("TCD" & n & "Enable")
+            Expect("TV " & n & " 1 " & vbCrLf)
+            Tick("TCD" & n & "Enable", False)
+            Expect("TV " & n & " 0" & vbCrLf)
+        Next
     End Sub
 
     <Fact>
@@ -130,15 +141,15 @@ Public Class DashboardTests
     <Fact>
     Public Sub BoardLinesAreListedAndFillTheirBoxes()
         StartOnCom1()
-        For Each text As String In {"Htr2 55", "Htr3 66", "EPC1 14.7", "TCD1 1.5", "TCD2 2.5", "Version 1.2", "Listening Slot: 3", "Configuration 3"}
+        For Each text As String In {"Htr2 55", "Htr3 66", "Htr4 77", "EPC1 14.7", "TCD1 1.5", "TCD2 2.5", "Version 1.2", "Listening Slot: 3", "Configuration 3"}
             Line(text)
         Next
         Expect("C PID" & vbCrLf)
         Dim display As ListBox = Find(Of ListBox)("Monitor")
-        Assert.Equal(8, display.Items.Count)
-        Assert.Equal(7, display.SelectedIndex)
-        Assert.Equal({"55", "66", "14.7", "1.5", "2.5", "1.2", "3", "PID"},
-                     {Box("Htr2Actual"), Box("Htr3Actual"), Box("EPC1Actual"), Box("TCD1Actual"), Box("TCD2Actual"), Box("Version"), Box("Slot"), Box("Configuration")})
+        Assert.Equal(9, display.Items.Count)
+        Assert.Equal(8, display.SelectedIndex)
+        Assert.Equal({"55", "66", "77", "14.7", "1.5", "2.5", "1.2", "3", "PID"},
+                     {Box("Htr2Actual"), Box("Htr3Actual"), Box("Htr4Actual"), Box("EPC1Actual"), Box("TCD1Actual"), Box("TCD2Actual"), Box("Version"), Box("Slot"), Box("Configuration")})
     End Sub
 
     <Fact>
@@ -154,12 +165,20 @@ Public Class DashboardTests
     <Fact>
     Public Sub UntickingSendsOnlyTheOffCommandAndBlanksTheReading()
         StartOnCom1()
-        For Each row As String() In {({"Htr3", "HE 3 1", "HV 3", "Htr3Actual"}), ({"EPC2", "EE 2 1", "EV 2", "EPC2Actual"}), ({"Ion", "", "IV", "IonActual"})}
+        Dim rows As New List(Of String())
+        For n As Integer = 1 To 4
+            rows.Add({"Htr" & n, "HE " & n & " 1" & vbCrLf, "HV " & n})
+        Next
+        For n As Integer = 1 To 2
+            rows.Add({"EPC" & n, "EE " & n & " 1" & vbCrLf, "EV " & n})
+        Next
+        rows.Add({"Ion", "", "IV"})
+        For Each row As String() In rows
             Tick(row(0) & "Enable")
-            Expect(If(row(1) = "", "", row(1) & vbCrLf) & row(2) & " 1" & vbCrLf)
+            Expect(row(1) & row(2) & " 1" & vbCrLf)
             Tick(row(0) & "Enable", False)
             Expect(row(2) & " 0" & vbCrLf)
-            Assert.Equal(" xxx ", Box(row(3)))
+            Assert.Equal(" xxx ", Box(row(0) & "Actual"))
         Next
         Click("IonZero")
         Expect("IO 0" & vbCrLf)
@@ -193,12 +212,13 @@ Public Class DashboardTests
         Next
         Assert.True(WaitFor(Function() Box("EPC2Actual") = "14.7"))
         Assert.Equal({"123.4", "180", ""}, {Box("Htr1Actual"), Box("Htr4Actual"), Box("EPC1Actual")})
-        For Each name As String In {"Htr1Enable", "EPC2Enable", "IONHVEnable", "BiasEnable", "BeadEnable", "IonEnable"}
+        Dim enabled As String() = {"Htr1Enable", "Htr2Enable", "Htr3Enable", "Htr4Enable", "EPC1Enable", "EPC2Enable", "IONHVEnable", "BiasEnable", "BeadEnable", "IonEnable"}
+        For Each name As String In enabled
             Tick(name)
         Next
         Line("Build Dec 14 2026")
         Assert.True(WaitFor(Function() Box("BuildDate") = "Dec 14 2026"))
-        Assert.Empty(Find(Of TabControl)("TabControl1").Controls.Cast(Of Control)().SelectMany(Function(page) page.Controls.OfType(Of CheckBox)()).Where(Function(c) c.Checked))
+        Assert.DoesNotContain(enabled, Function(name) Find(Of CheckBox)(name).Checked)
         Line("Htr1")
         Dim display As ListBox = Find(Of ListBox)("Monitor")
         Assert.True(WaitFor(Function() display.Items.Count = 5))
