@@ -39,11 +39,6 @@ Public Class Dashboard
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim iPort As Integer
 
-        ' DataReceived runs on a worker thread of the serial port, and its handler writes straight
-        ' into controls. Turning this check off keeps those writes from throwing
-        ' InvalidOperationException.
-        CheckForIllegalCrossThreadCalls = False
-
         Dim Params As New Params
         Dim SupportedPort As String = ""
 
@@ -256,6 +251,13 @@ Public Class Dashboard
         Dim CommandLine As String
 
         Try
+            ' DataReceived runs on a worker thread of the serial port. The handler runs again on
+            ' the window's thread, so the controls and the other writes to the port are only
+            ' touched there.
+            If InvokeRequired Then
+                BeginInvoke(New SerialDataReceivedEventHandler(AddressOf SerialPort1_DataReceived1), sender, e)
+                Return
+            End If
 
             ' This loops while at least two bytes are waiting, so a lone byte waits for a later
             ' event. ReadLine blocks until a LF arrives or the 500 ms ReadTimeout throws, and that

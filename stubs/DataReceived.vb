@@ -1,9 +1,8 @@
 ' Stand-in for SerialPort.DataReceived, which Mono never raises on Linux. Compiled into the
 ' program only off Windows (see src/Dashboard.vbproj), where .NET raises the event itself.
 ' A Windows Forms Timer of the form calls the form's own handler whenever the port is open and
-' more than one byte waits. It runs on the window's thread: under Mono, a worker thread's writes
-' into the controls hang the window (on Windows they are carried out on the window's thread,
-' which is what the handler's CheckForIllegalCrossThreadCalls = False relies on).
+' more than one byte waits. It runs on the window's thread, where the handler itself moves a
+' worker thread's call with BeginInvoke.
 Partial Class Dashboard
     Private WithEvents DataReceivedStandIn As New Timer With {.Interval = 10, .Enabled = True}
 

@@ -150,6 +150,11 @@ Public Class DashboardTests
         Assert.Equal(8, display.SelectedIndex)
         Assert.Equal({"55", "66", "77", "14.7", "1.5", "2.5", "1.2", "3", "PID"},
                      {Box("Htr2Actual"), Box("Htr3Actual"), Box("Htr4Actual"), Box("EPC1Actual"), Box("TCD1Actual"), Box("TCD2Actual"), Box("Version"), Box("Slot"), Box("Configuration")})
+        Dim writers As New List(Of Integer)
+        AddHandler Find(Of TextBox)("Htr1Actual").TextChanged, Sub() writers.Add(Threading.Thread.CurrentThread.ManagedThreadId)
+        LineOnPortThread("Htr1 44")
+        Assert.True(WaitFor(Function() Box("Htr1Actual") = "44"))
+        Assert.Equal({Threading.Thread.CurrentThread.ManagedThreadId}, writers)
     End Sub
 
     <Fact>

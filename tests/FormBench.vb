@@ -91,6 +91,22 @@ Public MustInherit Class FormBench
         boards("COM1").Write(text & vbCrLf)
     End Sub
 
+    ''' <summary>Sends one line from the board and raises the port's DataReceived on a worker
+    ''' thread, as .NET does; Mono raises none on Linux. No messages are pumped until the
+    ''' worker ends, so the stand-in's timer leaves the line to it.</summary>
+    Protected Sub LineOnPortThread(ByVal text As String)
+        Dim port As SerialPort = GetType(Dashboard).GetProperty("SerialPort1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Form)
+        Line(text)
+        Dim deadline As Date = Now.AddSeconds(3)
+        Do While port.BytesToRead < text.Length + 2 AndAlso Now < deadline
+            Threading.Thread.Sleep(10)
+        Loop
+        Dim raise As MethodInfo = GetType(SerialPort).GetMethod("OnDataReceived", BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {GetType(SerialDataReceivedEventArgs)}, Nothing)
+        Dim worker As New Threading.Thread(Sub() raise.Invoke(port, {Nothing})) With {.IsBackground = True}
+        worker.Start()
+        worker.Join(3000)
+    End Sub
+
     Protected Function Find(Of T As Control)(ByVal name As String) As T
         Return Form.Controls.Find(name, True)(0)
     End Function
