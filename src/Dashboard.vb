@@ -77,13 +77,14 @@ Public Class Dashboard
         Next iPort
 
         ' This branch is also taken when ports were found but none matched the saved name.
-        If (SupportedPort = "") Then
-            ' If nothing is supported, go with the first one put in the list even if we already know its not available (for error flagging)
+        If (SupportedPort = "") AndAlso AvailablePorts.Items.Count > 0 Then
+            ' If nothing is supported, go with the first one put in the list. Only ports that opened are listed.
             SupportedPort = AvailablePorts.Items(0)
             AvailablePorts.Text = SupportedPort
         End If
 
-        Call OpenComPort(SupportedPort)
+        ' With no port at all, the list stays empty and nothing is opened.
+        If (SupportedPort <> "") Then Call OpenComPort(SupportedPort)
 
     End Sub
 

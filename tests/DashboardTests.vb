@@ -14,6 +14,10 @@ Public Class DashboardTests
 
     <Fact>
     Public Sub StartOpensTheDashboardWindow()
+        Start(Nothing)
+        Assert.True(Form.Visible)
+        Assert.Empty(Find(Of ComboBox)("AvailablePorts").Items)
+        Form.Close()
         Board("COM1")
         Start("COM1")
         Assert.True(Form.Visible)
