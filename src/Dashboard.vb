@@ -44,11 +44,11 @@ Public Class Dashboard
 
         Try
             Dim reader As New System.Xml.Serialization.XmlSerializer(GetType(Params))
-            Dim file As New System.IO.FileStream("Dashboard.ini", IO.FileMode.Open)
-            ' When the file is missing or unreadable, Params stays new and ComPort stays Nothing.
-            ' The match below then never succeeds.
-            Params = reader.Deserialize(file)
-            file.Close()
+            Using file As New System.IO.FileStream("Dashboard.ini", IO.FileMode.Open)
+                ' When the file is missing or unreadable, Params stays new and ComPort stays Nothing.
+                ' The match below then never succeeds.
+                Params = reader.Deserialize(file)
+            End Using
         Catch ex As Exception
             MsgBox("No valid Dashboard.ini file.  Please pick a comm port")
         End Try
@@ -163,6 +163,7 @@ Public Class Dashboard
                 Htr2Actual.Text = " xxx "
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -179,6 +180,7 @@ Public Class Dashboard
                 Htr3Actual.Text = " xxx "
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -196,6 +198,7 @@ Public Class Dashboard
                 Htr4Actual.Text = " xxx "
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -213,6 +216,7 @@ Public Class Dashboard
                 EPC1Actual.Text = " xxx "
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -229,6 +233,7 @@ Public Class Dashboard
                 EPC2Actual.Text = " xxx "
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
@@ -243,6 +248,7 @@ Public Class Dashboard
                 IonActual.Text = " xxx "
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
     End Sub
@@ -394,7 +400,7 @@ Public Class Dashboard
             SerialPort1.Write("he 1 1" + Chr(&HD) + Chr(&HA))
             SerialPort1.Write("h 1 " & Htr1Setpoint.Text + Chr(&HD) + Chr(&HA))
             SerialPort1.Write("ha 1 1" + Chr(&HD) + Chr(&HA))
-            KeyboardBox.Text = ""
+            Htr1Setpoint.Text = ""
         End If
     End Sub
 
@@ -404,7 +410,7 @@ Public Class Dashboard
             SerialPort1.Write("he 2 1" + Chr(&HD) + Chr(&HA))
             SerialPort1.Write("h 2 " & Htr2Setpoint.Text + Chr(&HD) + Chr(&HA))
             SerialPort1.Write("ha 2 1" + Chr(&HD) + Chr(&HA))
-            KeyboardBox.Text = ""
+            Htr2Setpoint.Text = ""
         End If
 
     End Sub
@@ -415,7 +421,7 @@ Public Class Dashboard
             SerialPort1.Write("he 3 1" + Chr(&HD) + Chr(&HA))
             SerialPort1.Write("h 3 " & Htr3Setpoint.Text + Chr(&HD) + Chr(&HA))
             SerialPort1.Write("ha 3 1" + Chr(&HD) + Chr(&HA))
-            KeyboardBox.Text = ""
+            Htr3Setpoint.Text = ""
         End If
 
     End Sub
@@ -573,6 +579,7 @@ Public Class Dashboard
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
         End Try
 
