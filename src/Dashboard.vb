@@ -254,7 +254,7 @@ Public Class Dashboard
     End Sub
 
 
-    Private Sub SerialPort1_DataReceived1(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
+    Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Dim CommandLine As String
 
         Try
@@ -262,7 +262,7 @@ Public Class Dashboard
             ' the window's thread, so the controls and the other writes to the port are only
             ' touched there.
             If InvokeRequired Then
-                BeginInvoke(New SerialDataReceivedEventHandler(AddressOf SerialPort1_DataReceived1), sender, e)
+                BeginInvoke(New SerialDataReceivedEventHandler(AddressOf SerialPort1_DataReceived), sender, e)
                 Return
             End If
 
@@ -447,7 +447,7 @@ Public Class Dashboard
 
     End Sub
 
-    Private Sub EPC1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EPC1Setpoint.KeyPress
+    Private Sub EPC1Setpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EPC1Setpoint.KeyPress
 
         If e.KeyChar = Chr(&HD) Then
             SerialPort1.Write("ee 1 1" + Chr(&HD) + Chr(&HA))
@@ -456,7 +456,7 @@ Public Class Dashboard
 
     End Sub
 
-    Private Sub EPC2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EPC2Setpoint.KeyPress
+    Private Sub EPC2Setpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EPC2Setpoint.KeyPress
 
         If e.KeyChar = Chr(&HD) Then
             SerialPort1.Write("ee 2 1" + Chr(&HD) + Chr(&HA))
@@ -465,21 +465,21 @@ Public Class Dashboard
 
     End Sub
 
-    Private Sub Offset_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles IonOffset.KeyPress
+    Private Sub IonOffset_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles IonOffset.KeyPress
         If e.KeyChar = Chr(&HD) Then
             SerialPort1.Write("IO " & IonOffset.Text + Chr(&HD) + Chr(&HA))
         End If
 
     End Sub
 
-    Private Sub TCD1Course_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD1Volts.KeyPress
+    Private Sub TCD1Volts_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD1Volts.KeyPress
         If e.KeyChar = Chr(&HD) Then
             SerialPort1.Write("T 1 " & TCD1Volts.Text + Chr(&HD) + Chr(&HA))
         End If
 
     End Sub
 
-    Private Sub TCD2Course_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD2Volts.KeyPress
+    Private Sub TCD2Volts_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD2Volts.KeyPress
         If e.KeyChar = Chr(&HD) Then
             SerialPort1.Write("T 2 " & TCD2Volts.Text + Chr(&HD) + Chr(&HA))
         End If
@@ -500,14 +500,14 @@ Public Class Dashboard
 
     End Sub
 
-    Private Sub TCD1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD1Offset.KeyPress
+    Private Sub TCD1Offset_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD1Offset.KeyPress
         If e.KeyChar = Chr(&HD) Then
             SerialPort1.Write("TO 1 " & TCD1Offset.Text + Chr(&HD) + Chr(&HA))
         End If
 
     End Sub
 
-    Private Sub TCD2_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD2Offset.KeyPress
+    Private Sub TCD2Offset_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD2Offset.KeyPress
         If e.KeyChar = Chr(&HD) Then
             SerialPort1.Write("TO 2 " & TCD2Offset.Text + Chr(&HD) + Chr(&HA))
         End If
@@ -609,7 +609,7 @@ Public Class Dashboard
 
     End Sub
 
-    Private Sub GainSetpoint_SelectionChangeCommitted(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GainSetpoint.SelectedValueChanged
+    Private Sub GainSetpoint_SelectedValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GainSetpoint.SelectedValueChanged
         Try
             ' This guard keeps a selection change made while the port is closed from throwing.
             If SerialPort1.IsOpen Then

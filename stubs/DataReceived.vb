@@ -8,7 +8,7 @@ Partial Class Dashboard
 
     Private Sub DataReceivedStandIn_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataReceivedStandIn.Tick
         If SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 1 Then
-            SerialPort1_DataReceived1(SerialPort1, Nothing)
+            SerialPort1_DataReceived(SerialPort1, Nothing)
         End If
     End Sub
 End Class
