@@ -114,9 +114,9 @@ Public Class Dashboard
 
             ' This start-up sequence is sent on every (re)open. The writes run even when Open
             ' above failed, and then they throw to the caller.
-            .Write("IR 1" & Chr(&HD) + Chr(&HA))
-            .Write(Chr(&HD) + Chr(&HA))
-            .Write("C" & Chr(&HD) + Chr(&HA))
+            .Write("IR 1" & vbCrLf)
+            .Write(vbCrLf)
+            .Write("C" & vbCrLf)
         End With
     End Sub
 
@@ -139,10 +139,10 @@ Public Class Dashboard
             If Htr1Enable.Checked Then
                 ' Enabling sends HE and then HV. Disabling sends only "HV n 0", so HE is left as
                 ' it was.
-                SerialPort1.Write("HE 1 1" & Chr(&HD) + Chr(&HA))
-                SerialPort1.Write("HV 1 1" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("HE 1 1" & vbCrLf)
+                SerialPort1.Write("HV 1 1" & vbCrLf)
             Else
-                SerialPort1.Write("HV 1 0" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("HV 1 0" & vbCrLf)
                 ' This placeholder is replaced by the next Htr1 reading that arrives.
                 Htr1Actual.Text = " xxx "
             End If
@@ -156,10 +156,10 @@ Public Class Dashboard
         'get the checkbox state here     
         Try
             If Htr2Enable.Checked Then
-                SerialPort1.Write("HE 2 1" & Chr(&HD) + Chr(&HA))
-                SerialPort1.Write("HV 2 1" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("HE 2 1" & vbCrLf)
+                SerialPort1.Write("HV 2 1" & vbCrLf)
             Else
-                SerialPort1.Write("HV 2 0" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("HV 2 0" & vbCrLf)
                 Htr2Actual.Text = " xxx "
             End If
         Catch ex As Exception
@@ -173,10 +173,10 @@ Public Class Dashboard
         'get the checkbox state here     
         Try
             If Htr3Enable.Checked Then
-                SerialPort1.Write("HE 3 1" & Chr(&HD) + Chr(&HA))
-                SerialPort1.Write("HV 3 1" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("HE 3 1" & vbCrLf)
+                SerialPort1.Write("HV 3 1" & vbCrLf)
             Else
-                SerialPort1.Write("HV 3 0" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("HV 3 0" & vbCrLf)
                 Htr3Actual.Text = " xxx "
             End If
         Catch ex As Exception
@@ -191,10 +191,10 @@ Public Class Dashboard
         'get the checkbox state here 
         Try
             If Htr4Enable.Checked Then
-                SerialPort1.Write("HE 4 1" & Chr(&HD) + Chr(&HA))
-                SerialPort1.Write("HV 4 1" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("HE 4 1" & vbCrLf)
+                SerialPort1.Write("HV 4 1" & vbCrLf)
             Else
-                SerialPort1.Write("HV 4 0" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("HV 4 0" & vbCrLf)
                 Htr4Actual.Text = " xxx "
             End If
         Catch ex As Exception
@@ -209,10 +209,10 @@ Public Class Dashboard
         Try
             'get the checkbox state here 
             If EPC1Enable.Checked Then
-                SerialPort1.Write("EE 1 1" & Chr(&HD) + Chr(&HA))
-                SerialPort1.Write("EV 1 1" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("EE 1 1" & vbCrLf)
+                SerialPort1.Write("EV 1 1" & vbCrLf)
             Else
-                SerialPort1.Write("EV 1 0" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("EV 1 0" & vbCrLf)
                 EPC1Actual.Text = " xxx "
             End If
         Catch ex As Exception
@@ -226,10 +226,10 @@ Public Class Dashboard
         'get the checkbox state here 
         Try
             If EPC2Enable.Checked Then
-                SerialPort1.Write("EE 2 1" & Chr(&HD) + Chr(&HA))
-                SerialPort1.Write("EV 2 1" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("EE 2 1" & vbCrLf)
+                SerialPort1.Write("EV 2 1" & vbCrLf)
             Else
-                SerialPort1.Write("EV 2 0" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("EV 2 0" & vbCrLf)
                 EPC2Actual.Text = " xxx "
             End If
         Catch ex As Exception
@@ -242,9 +242,9 @@ Public Class Dashboard
     Private Sub IonEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IonEnable.CheckedChanged
         Try
             If IonEnable.Checked Then
-                SerialPort1.Write("IV 1" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("IV 1" & vbCrLf)
             Else
-                SerialPort1.Write("IV 0" & Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("IV 0" & vbCrLf)
                 IonActual.Text = " xxx "
             End If
         Catch ex As Exception
@@ -274,8 +274,8 @@ Public Class Dashboard
                 ' ReadLine cuts at LF and leaves any CR behind. Stripping both makes "Htr1 25\r"
                 ' and "Htr1 25" parse the same, and turns a bare CR LF into an empty line that is
                 ' skipped.
-                CommandLine = CommandLine.Replace(Chr(&HD), "")
-                CommandLine = CommandLine.Replace(Chr(&HA), "")
+                CommandLine = CommandLine.Replace(vbCr, "")
+                CommandLine = CommandLine.Replace(vbLf, "")
 
                 If CommandLine <> "" Then
                     'Print the line to the command window
@@ -368,8 +368,8 @@ Public Class Dashboard
     Private Sub Actuator_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Actuator.KeyPress
         'use the enter key to perform these actions
         Try
-            If e.KeyChar = Chr(&HD) Then
-                SerialPort1.Write("A " & Actuator.Text + Chr(&HD) + Chr(&HA))
+            If e.KeyChar = vbCr Then
+                SerialPort1.Write("A " & Actuator.Text + vbCrLf)
             End If
         Catch ex As Exception
 
@@ -381,8 +381,8 @@ Public Class Dashboard
  
     Private Sub KeyboardBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles KeyboardBox.KeyPress
         Try
-            If e.KeyChar = Chr(&HD) Then
-                SerialPort1.Write(KeyboardBox.Text + Chr(&HD) + Chr(&HA))
+            If e.KeyChar = vbCr Then
+                SerialPort1.Write(KeyboardBox.Text + vbCrLf)
                 KeyboardBox.Text = ""
             End If
 
@@ -394,22 +394,22 @@ Public Class Dashboard
 
     Private Sub Htr1Setpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Htr1Setpoint.KeyPress
 
-        If e.KeyChar = Chr(&HD) Then
+        If e.KeyChar = vbCr Then
             ' The order is enable, then setpoint, then "ha". Heater 4 below uses the same first
             ' two steps and picks its "ha" mode from the ramp.
-            SerialPort1.Write("he 1 1" + Chr(&HD) + Chr(&HA))
-            SerialPort1.Write("h 1 " & Htr1Setpoint.Text + Chr(&HD) + Chr(&HA))
-            SerialPort1.Write("ha 1 1" + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("he 1 1" + vbCrLf)
+            SerialPort1.Write("h 1 " & Htr1Setpoint.Text + vbCrLf)
+            SerialPort1.Write("ha 1 1" + vbCrLf)
             Htr1Setpoint.Text = ""
         End If
     End Sub
 
     Private Sub Htr2Setpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Htr2Setpoint.KeyPress
 
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("he 2 1" + Chr(&HD) + Chr(&HA))
-            SerialPort1.Write("h 2 " & Htr2Setpoint.Text + Chr(&HD) + Chr(&HA))
-            SerialPort1.Write("ha 2 1" + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("he 2 1" + vbCrLf)
+            SerialPort1.Write("h 2 " & Htr2Setpoint.Text + vbCrLf)
+            SerialPort1.Write("ha 2 1" + vbCrLf)
             Htr2Setpoint.Text = ""
         End If
 
@@ -417,29 +417,29 @@ Public Class Dashboard
 
     Private Sub Htr3Setpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Htr3Setpoint.KeyPress
 
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("he 3 1" + Chr(&HD) + Chr(&HA))
-            SerialPort1.Write("h 3 " & Htr3Setpoint.Text + Chr(&HD) + Chr(&HA))
-            SerialPort1.Write("ha 3 1" + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("he 3 1" + vbCrLf)
+            SerialPort1.Write("h 3 " & Htr3Setpoint.Text + vbCrLf)
+            SerialPort1.Write("ha 3 1" + vbCrLf)
             Htr3Setpoint.Text = ""
         End If
 
     End Sub
 
     Private Sub Htr4Setpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Htr4Setpoint.KeyPress
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("he 4 1" + Chr(&HD) + Chr(&HA))
-            SerialPort1.Write("h 4 " + Htr4Setpoint.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("he 4 1" + vbCrLf)
+            SerialPort1.Write("h 4 " + Htr4Setpoint.Text + vbCrLf)
             ' A nonzero ramp makes the board ramp instead of jumping straight to the setpoint ("0
             ' for Ballistic"). Example: Ramp "10" sends "hr 4 10" and then "ha 4 2". A blank box
             ' or "0" sends "ha 4 1". Val keeps only the leading number, so "10 C/min" still sends
             ' 10.
             If Val(Ramp.Text) <> 0 Then
                 'We want to ramp (make sure an oven is connected)!!
-                SerialPort1.Write("hr 4 " & Val(Ramp.Text).ToString + Chr(&HD) + Chr(&HA))
-                SerialPort1.Write("ha 4 2" + Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("hr 4 " & Val(Ramp.Text).ToString + vbCrLf)
+                SerialPort1.Write("ha 4 2" + vbCrLf)
             Else
-                SerialPort1.Write("ha 4 1" + Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("ha 4 1" + vbCrLf)
 
             End If
 
@@ -449,73 +449,73 @@ Public Class Dashboard
 
     Private Sub EPC1Setpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EPC1Setpoint.KeyPress
 
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("ee 1 1" + Chr(&HD) + Chr(&HA))
-            SerialPort1.Write("e 1 " & EPC1Setpoint.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("ee 1 1" + vbCrLf)
+            SerialPort1.Write("e 1 " & EPC1Setpoint.Text + vbCrLf)
         End If
 
     End Sub
 
     Private Sub EPC2Setpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EPC2Setpoint.KeyPress
 
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("ee 2 1" + Chr(&HD) + Chr(&HA))
-            SerialPort1.Write("e 2 " & EPC2Setpoint.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("ee 2 1" + vbCrLf)
+            SerialPort1.Write("e 2 " & EPC2Setpoint.Text + vbCrLf)
         End If
 
     End Sub
 
     Private Sub IonOffset_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles IonOffset.KeyPress
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("IO " & IonOffset.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("IO " & IonOffset.Text + vbCrLf)
         End If
 
     End Sub
 
     Private Sub TCD1Volts_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD1Volts.KeyPress
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("T 1 " & TCD1Volts.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("T 1 " & TCD1Volts.Text + vbCrLf)
         End If
 
     End Sub
 
     Private Sub TCD2Volts_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD2Volts.KeyPress
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("T 2 " & TCD2Volts.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("T 2 " & TCD2Volts.Text + vbCrLf)
         End If
 
     End Sub
 
     Private Sub TCD1Gain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD1Gain.KeyPress
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("TG 1 " & TCD1Gain.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("TG 1 " & TCD1Gain.Text + vbCrLf)
         End If
 
     End Sub
 
     Private Sub TCD2Gain_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD2Gain.KeyPress
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("TG 2 " & TCD2Gain.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("TG 2 " & TCD2Gain.Text + vbCrLf)
         End If
 
     End Sub
 
     Private Sub TCD1Offset_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD1Offset.KeyPress
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("TO 1 " & TCD1Offset.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("TO 1 " & TCD1Offset.Text + vbCrLf)
         End If
 
     End Sub
 
     Private Sub TCD2Offset_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TCD2Offset.KeyPress
-        If e.KeyChar = Chr(&HD) Then
-            SerialPort1.Write("TO 2 " & TCD2Offset.Text + Chr(&HD) + Chr(&HA))
+        If e.KeyChar = vbCr Then
+            SerialPort1.Write("TO 2 " & TCD2Offset.Text + vbCrLf)
         End If
 
     End Sub
 
     Private Sub IonSetpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles IonSetpoint.KeyPress
-        If e.KeyChar = Chr(&HD) Then
+        If e.KeyChar = vbCr Then
             ' Enter here sends the new value only while the box is checked. When it is unchecked,
             ' the handler sends "IH 0" again. The Bias and Bead setpoint boxes below behave the
             ' same way.
@@ -526,14 +526,14 @@ Public Class Dashboard
     End Sub
 
     Private Sub BiasSetpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BiasSetpoint.KeyPress
-        If e.KeyChar = Chr(&HD) Then
+        If e.KeyChar = vbCr Then
             Call BiasEnable_CheckedChanged(sender, e)
 
         End If
     End Sub
 
     Private Sub BeadSetpoint_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles BeadSetpoint.KeyPress
-        If e.KeyChar = Chr(&HD) Then
+        If e.KeyChar = vbCr Then
             Call BeadEnable_CheckedChanged(sender, e)
 
         End If
@@ -542,9 +542,9 @@ Public Class Dashboard
 
     Private Sub IONHVEnable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IONHVEnable.CheckedChanged
         If IONHVEnable.Checked Then
-            SerialPort1.Write("IH " & IonSetpoint.Text + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("IH " & IonSetpoint.Text + vbCrLf)
         Else
-            SerialPort1.Write("IH 0" + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("IH 0" + vbCrLf)
 
         End If
 
@@ -552,18 +552,18 @@ Public Class Dashboard
 
     Private Sub TCD1Enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TCD1Enable.CheckedChanged
         If TCD1Enable.Checked Then
-            SerialPort1.Write("TV 1 1 " + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("TV 1 1 " + vbCrLf)
         Else
-            SerialPort1.Write("TV 1 0" + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("TV 1 0" + vbCrLf)
         End If
 
     End Sub
 
     Private Sub TCD2Enable_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TCD2Enable.CheckedChanged
         If TCD2Enable.Checked Then
-            SerialPort1.Write("TV 2 1 " + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("TV 2 1 " + vbCrLf)
         Else
-            SerialPort1.Write("TV 2 0" + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("TV 2 0" + vbCrLf)
         End If
 
     End Sub
@@ -572,9 +572,9 @@ Public Class Dashboard
 
         Try
             If BiasEnable.Checked Then
-                SerialPort1.Write("IB " & BiasSetpoint.Text + Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("IB " & BiasSetpoint.Text + vbCrLf)
             Else
-                SerialPort1.Write("IB 0" + Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("IB 0" + vbCrLf)
 
             End If
 
@@ -591,16 +591,16 @@ Public Class Dashboard
         ' text that BeadIgnitor_Click sets. Any other caption sends G commands.
         If BeadIgnitor.Text = "Bead" Then
             If BeadEnable.Checked Then
-                SerialPort1.Write("B " & BeadSetpoint.Text + Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("B " & BeadSetpoint.Text + vbCrLf)
             Else
-                SerialPort1.Write("B 0" + Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("B 0" + vbCrLf)
 
             End If
         Else
             If BeadEnable.Checked Then
-                SerialPort1.Write("G " & BeadSetpoint.Text + Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("G " & BeadSetpoint.Text + vbCrLf)
             Else
-                SerialPort1.Write("G 0" + Chr(&HD) + Chr(&HA))
+                SerialPort1.Write("G 0" + vbCrLf)
 
             End If
 
@@ -613,8 +613,7 @@ Public Class Dashboard
         Try
             ' This guard keeps a selection change made while the port is closed from throwing.
             If SerialPort1.IsOpen Then
-                ' SelectedItem holds "1" to "6" as strings, so + joins them as text. vbCrLf is the
-                ' same CR LF that the other commands end with.
+                ' SelectedItem holds "1" to "6" as strings, so + joins them as text.
                 SerialPort1.Write("IR " + GainSetpoint.SelectedItem + vbCrLf)
             End If
 
@@ -628,7 +627,7 @@ Public Class Dashboard
             ' The current ion reading becomes the offset. Example: Signal "12.5" sends "IO 12.5".
             ' A " xxx " placeholder gives "IO 0".
             IonOffset.Text = Val(IonActual.Text).ToString()
-            SerialPort1.Write("IO " & IonOffset.Text + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("IO " & IonOffset.Text + vbCrLf)
         Catch ex As Exception
 
         End Try
@@ -636,7 +635,7 @@ Public Class Dashboard
     End Sub
     Private Sub TCD1Zero_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TCD1Zero.Click
         Try
-            SerialPort1.Write("TZ 1" + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("TZ 1" + vbCrLf)
         Catch ex As Exception
 
         End Try
@@ -644,7 +643,7 @@ Public Class Dashboard
 
     Private Sub TCD2Zero_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TCD2Zero.Click
         Try
-            SerialPort1.Write("TZ 2" + Chr(&HD) + Chr(&HA))
+            SerialPort1.Write("TZ 2" + vbCrLf)
         Catch ex As Exception
 
         End Try
